@@ -13,15 +13,43 @@ Partial Public Class Form1
     Private ImAdmin As Boolean
     Private mode As Boolean
     Private consolePassword As String
-    Private seperator As String
+    Private seperator As String = ";"
     Private Buffer() As String
     ''' <summary>
     ''' Background color that marks invalid input; firstPlaceOfWrongDatas searches for it.
     ''' </summary>
-    Private wrongColor As System.Drawing.Color
+    Private wrongColor As System.Drawing.Color = Color.Red
     Private lat As Double
     Private lon As Double
-    Private GoogleControl1 As GoogleControl
+    Private GoogleControl1 As New GoogleControl(16, 0, 0)
+    Private validColor As System.Drawing.Color = Color.White
+    Private checkValidColor As System.Drawing.Color = Color.Transparent
+    Private difColor As System.Drawing.Color = Color.Yellow
+    Private messageToCorrect As String = "Correct the red fields!"
+    Private messageToSave As String = "Write the yellow fields to IRIS!"
+    Private CONNECTED As Boolean
+    Private IRIS_Version As String = ""
+    Private VersionBorder As String = "1.0.0"
+    Private BT_TabPage As Boolean
+    Private gpsStatRing As String = "everyone"
+    ''' <summary>
+    ''' Debug switch that shows Button3 and TextBox4. It stays off; admin login goes through the
+    ''' Admin menu.
+    ''' </summary>
+    Private macskazasGomb As Boolean = False
+    ''' <summary>
+    ''' Console history length; the designer also uses it as a size of 50.
+    ''' </summary>
+    Private maxCommands As Integer = 50
+    ''' <summary>
+    ''' Read attempts reboot_Iris waits for the boot message; the designer also uses it as a size
+    ''' of 100.
+    ''' </summary>
+    Private setGetDTWait As Integer = 100
+    Private Commands(0) As String
+    Private cp As Integer
+    Private ct As Integer = -1
+    Private confVarCount As Integer
 
     Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
     Friend WithEvents Label43 As System.Windows.Forms.Label
