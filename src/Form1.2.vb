@@ -223,15 +223,13 @@ Partial Public Class Form1
     Function latLonToString(ByVal latOrLon As String) As String
         Dim str As String = ""
         If latOrLon = "latitude" Then
-            str = lat.ToString
+            str = lat.ToString(Globalization.CultureInfo.InvariantCulture)
         Else
-            str = lon.ToString
+            str = lon.ToString(Globalization.CultureInfo.InvariantCulture)
         End If
 
-        ' The number text must contain exactly one comma, as written in cultures with a comma
-        ' decimal separator; "19,040235" becomes "19.040235". A whole number has no s(1).
-        Dim s() As String = Split(str, ",")
-        Return (s(0) + "." + s(1))
+        ' Written with a dot, whatever the culture.
+        Return str
     End Function
 
     ''' <summary>

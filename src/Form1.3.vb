@@ -389,7 +389,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        MsgBox("Revision: " & 455 & vbCrLf & "Commit date: " & version.commit_date & vbCrLf & "Build date: " & version.build_date & vbCrLf & "Local mod flag: " & version.local_mod_flag, MsgBoxStyle.Information)
+        MsgBox("Revision: " & version.revision & vbCrLf & "Commit date: " & version.commit_date & vbCrLf & "Build date: " & version.build_date & vbCrLf & "Local mod flag: " & version.local_mod_flag, MsgBoxStyle.Information)
     End Sub
 
     Private Sub AdminToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdminToolStripMenuItem.Click

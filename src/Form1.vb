@@ -278,11 +278,7 @@ Partial Public Class Form1
     Function UnixToTime(ByVal strUnixTime As String) As DateTime
         ' Val gives 0 for non-numeric text, so bad input yields the epoch instead of an error.
         Dim d As Date = DateAdd(DateInterval.Second, Val(strUnixTime), New DateTime(1970, 1, 1))
-        ' This hour is added on top of the offset that modifyValues adds.
-        If d.IsDaylightSavingTime() Then
-
-            d = DateAdd(DateInterval.Hour, 1, d)
-        End If
+        ' The local offset, daylight saving time included, is added once, by modifyValues.
         Return d
     End Function
 

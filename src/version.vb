@@ -1,5 +1,5 @@
 ''' <summary>
-''' Build details; commit_date, build_date and local_mod_flag appear in the About box.
+''' Build details; revision, commit_date, build_date and local_mod_flag appear in the About box.
 ''' </summary>
 Module version
     Public revision As String = "466"
