@@ -19,6 +19,12 @@ Public Class StartTests
             Assert.Equal(67, objects.Length)
             Assert.All(objects, Sub(p) Assert.NotNull(p.obj))
         End Using
+        Dim application As Object = IRIS___configurator.My.MyProject.Application
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        application.GetType().GetMethod("OnCreateMainForm", flags).Invoke(application, Nothing)
+        Using main As Form = application.GetType().GetProperty("MainForm", flags).GetValue(application)
+            Assert.IsType(Of Form1)(main)
+        End Using
     End Sub
 
     <Fact>
