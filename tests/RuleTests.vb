@@ -44,7 +44,7 @@ Public Class RuleTests
             Dim f As Form1 = unit.Form
             unit.SetConfigs("system.hwrev", "HW21:BT2:GPS1")
             Assert.True(f.BTDevice())
-            unit.SetConfigs("system.hwrev", "HW21:GPS1:bt")
+            unit.SetConfigs("system.hwrev", "HW21:BL1:bt2")
             Assert.False(f.BTDevice())
             unit.SetConfigs("time", "0")
             Assert.False(f.BTDevice())
