@@ -33,28 +33,16 @@ Public Class OtherTests
     End Sub
 
     <Fact>
-    Sub GoogleMapsLink_opensThePositionWithDots()
+    Sub GoogleMapsLink_opensThePositionWithDotsInAnyCulture()
         Dim culture As CultureInfo = Thread.CurrentThread.CurrentCulture
         Try
-            Thread.CurrentThread.CurrentCulture = New CultureInfo("hu-HU")
             Using unit As New Unit()
                 unit.Form.Tab_control.SelectedTab = unit.Form.TabPage5
-            unit.Form.Button6.PerformClick()
-                Assert.Equal("https://www.google.com/maps?T=m&q=47.4979937+19.0402351", Unit.Opened(Sub() unit.Form.Button5.PerformClick()))
-            End Using
-        Finally
-            Thread.CurrentThread.CurrentCulture = culture
-        End Try
-    End Sub
-
-    <Fact>
-    Sub GoogleMapsLink_withoutAFixInADotCulture()
-        Dim culture As CultureInfo = Thread.CurrentThread.CurrentCulture
-        Try
-            Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-            Using unit As New Unit()
-                unit.Form.Tab_control.SelectedTab = unit.Form.TabPage5
+                Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
                 Assert.Equal("https://www.google.com/maps?T=m&q=0+0", Unit.Opened(Sub() unit.Form.Button5.PerformClick()))
+                Thread.CurrentThread.CurrentCulture = New CultureInfo("hu-HU")
+                unit.Form.Button6.PerformClick()
+                Assert.Equal("https://www.google.com/maps?T=m&q=47.4979937+19.0402351", Unit.Opened(Sub() unit.Form.Button5.PerformClick()))
             End Using
         Finally
             Thread.CurrentThread.CurrentCulture = culture

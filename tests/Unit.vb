@@ -161,6 +161,7 @@ Friend NotInheritable Class Unit
         boxWatch.Dispose()
         stub.Kill()
         stub.WaitForExit()
+        IO.File.Delete(Port)
         Form.Dispose()
     End Sub
 End Class
