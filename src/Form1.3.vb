@@ -158,11 +158,11 @@ Partial Public Class Form1
             Dim par_ As Integer
 
             Do While Not SR.EndOfStream()
-                ' Every line must contain the separator, since line_(1) is read without a check.
-                ' Files from SaveAs use ";" between name and value.
+                ' A line without the separator is skipped. Files from SaveAs use ";" between name
+                ' and value.
                 line_ = Split(SR.ReadLine, seperator)
                 par_ = indexByName(line_(0), Objects)
-                If (par_ >= 0) Then
+                If (par_ >= 0) And line_.Length > 1 Then
                     If TypeOf (Objects(par_).obj) Is CheckBox Then
                         ' Only the exact lowercase "true" checks the box; any other text clears
                         ' it.

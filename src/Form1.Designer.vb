@@ -376,13 +376,13 @@ Partial Class Form1
         'SaveFileDialog1
         '
         Me.SaveFileDialog1.DefaultExt = "base"
-        Me.SaveFileDialog1.Filter = """IRIS files|*.base|All files|*.*"""
+        Me.SaveFileDialog1.Filter = "IRIS files|*.base|All files|*.*"
         '
         'OpenFileDialog1
         '
         Me.OpenFileDialog1.DefaultExt = "base"
         Me.OpenFileDialog1.FileName = "OpenFileDialog1"
-        Me.OpenFileDialog1.Filter = """IRIS files|*.base|All files|*.*"""
+        Me.OpenFileDialog1.Filter = "IRIS files|*.base|All files|*.*"
         '
         'Button4
         '

@@ -141,7 +141,7 @@ Partial Public Class Form1
         ImAdmin = False
 
         refreshAll(False)
-        Return True
+        Return benneVan_e(value, "+LOG Disabled (0)")
     End Function
 
     Private Sub TextBox4_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox4.KeyPress
@@ -423,6 +423,7 @@ Partial Public Class Form1
         ' Drops all previously read entries so values from an earlier read or login level are not
         ' shown.
         ReDim Configs(0)
+        confVarCount = 0
 
         If ImAdmin Then
             sudo(consolePassword)

@@ -57,6 +57,12 @@ Public Class AdminTests
             Assert.False(f.Button2.Visible)
             Assert.True(f.AdminToolStripMenuItem.Enabled)
             Assert.Equal("internet", f.TextBox5.Text)
+            ' The boot message is the unit's second line, so one read attempt misses it.
+            unit.Admin()
+            unit.Field("setGetDTWait") = 1
+            unit.Answer("OK")
+            f.Button2.PerformClick()
+            Assert.Equal("An error occured!", unit.Said.Last())
         End Using
     End Sub
 
