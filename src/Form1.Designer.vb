@@ -388,7 +388,7 @@ Partial Class Form1
         '
         Me.Button4.Location = New System.Drawing.Point(323, 33)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(maxCommands, 23)
+        Me.Button4.Size = New System.Drawing.Size(50, 23)
         Me.Button4.TabIndex = 14
         Me.Button4.Text = "Beep (:"
         Me.ToolTip1.SetToolTip(Me.Button4, "Beep")
@@ -400,7 +400,7 @@ Partial Class Form1
         Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
         Me.PictureBox1.Location = New System.Drawing.Point(555, 25)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(80, maxCommands)
+        Me.PictureBox1.Size = New System.Drawing.Size(80, 50)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.PictureBox1.TabIndex = 15
         Me.PictureBox1.TabStop = False
@@ -1035,7 +1035,7 @@ Partial Class Form1
         Me.TextBox7.BackColor = System.Drawing.Color.White
         Me.TextBox7.Location = New System.Drawing.Point(131, 74)
         Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox7.Size = New System.Drawing.Size(100, 20)
         Me.TextBox7.TabIndex = 9
         '
         'Label17
@@ -1052,7 +1052,7 @@ Partial Class Form1
         Me.TextBox6.BackColor = System.Drawing.Color.White
         Me.TextBox6.Location = New System.Drawing.Point(131, 48)
         Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox6.Size = New System.Drawing.Size(100, 20)
         Me.TextBox6.TabIndex = 8
         '
         'TextBox5
@@ -1060,7 +1060,7 @@ Partial Class Form1
         Me.TextBox5.BackColor = System.Drawing.Color.White
         Me.TextBox5.Location = New System.Drawing.Point(131, 22)
         Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox5.Size = New System.Drawing.Size(100, 20)
         Me.TextBox5.TabIndex = 7
         '
         'GroupBox1
@@ -1104,7 +1104,7 @@ Partial Class Form1
         Me.Label18.AutoSize = True
         Me.Label18.Location = New System.Drawing.Point(8, 23)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(maxCommands, 13)
+        Me.Label18.Size = New System.Drawing.Size(50, 13)
         Me.Label18.TabIndex = 14
         Me.Label18.Text = "Server 1:"
         '
@@ -1139,7 +1139,7 @@ Partial Class Form1
         Me.Label19.AutoSize = True
         Me.Label19.Location = New System.Drawing.Point(8, 49)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(maxCommands, 13)
+        Me.Label19.Size = New System.Drawing.Size(50, 13)
         Me.Label19.TabIndex = 15
         Me.Label19.Text = "Server 2:"
         '
@@ -1157,7 +1157,7 @@ Partial Class Form1
         Me.TextBox19.BackColor = System.Drawing.Color.White
         Me.TextBox19.Location = New System.Drawing.Point(431, 20)
         Me.TextBox19.Name = "TextBox19"
-        Me.TextBox19.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox19.Size = New System.Drawing.Size(100, 20)
         Me.TextBox19.TabIndex = 20
         Me.ToolTip1.SetToolTip(Me.TextBox19, "Firmware update server.")
         '
@@ -1185,7 +1185,7 @@ Partial Class Form1
         Me.Label20.AutoSize = True
         Me.Label20.Location = New System.Drawing.Point(8, 75)
         Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(maxCommands, 13)
+        Me.Label20.Size = New System.Drawing.Size(50, 13)
         Me.Label20.TabIndex = 16
         Me.Label20.Text = "Server 3:"
         '
@@ -1203,7 +1203,7 @@ Partial Class Form1
         Me.TextBox12.BackColor = System.Drawing.Color.White
         Me.TextBox12.Location = New System.Drawing.Point(64, 20)
         Me.TextBox12.Name = "TextBox12"
-        Me.TextBox12.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox12.Size = New System.Drawing.Size(100, 20)
         Me.TextBox12.TabIndex = 14
         '
         'Label23
@@ -1220,7 +1220,7 @@ Partial Class Form1
         Me.TextBox13.BackColor = System.Drawing.Color.White
         Me.TextBox13.Location = New System.Drawing.Point(64, 46)
         Me.TextBox13.Name = "TextBox13"
-        Me.TextBox13.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox13.Size = New System.Drawing.Size(100, 20)
         Me.TextBox13.TabIndex = 16
         '
         'Label22
@@ -1237,7 +1237,7 @@ Partial Class Form1
         Me.TextBox14.BackColor = System.Drawing.Color.White
         Me.TextBox14.Location = New System.Drawing.Point(64, 72)
         Me.TextBox14.Name = "TextBox14"
-        Me.TextBox14.Size = New System.Drawing.Size(setGetDTWait, 20)
+        Me.TextBox14.Size = New System.Drawing.Size(100, 20)
         Me.TextBox14.TabIndex = 18
         '
         'Label21
@@ -1378,7 +1378,7 @@ Partial Class Form1
         'Label98
         '
         Me.Label98.AutoSize = True
-        Me.Label98.Location = New System.Drawing.Point(501, setGetDTWait)
+        Me.Label98.Location = New System.Drawing.Point(501, 100)
         Me.Label98.Name = "Label98"
         Me.Label98.Size = New System.Drawing.Size(0, 13)
         Me.Label98.TabIndex = 33
@@ -1386,7 +1386,7 @@ Partial Class Form1
         'Label97
         '
         Me.Label97.AutoSize = True
-        Me.Label97.Location = New System.Drawing.Point(343, setGetDTWait)
+        Me.Label97.Location = New System.Drawing.Point(343, 100)
         Me.Label97.Name = "Label97"
         Me.Label97.Size = New System.Drawing.Size(0, 13)
         Me.Label97.TabIndex = 32
@@ -1394,7 +1394,7 @@ Partial Class Form1
         'Label96
         '
         Me.Label96.AutoSize = True
-        Me.Label96.Location = New System.Drawing.Point(409, setGetDTWait)
+        Me.Label96.Location = New System.Drawing.Point(409, 100)
         Me.Label96.Name = "Label96"
         Me.Label96.Size = New System.Drawing.Size(86, 13)
         Me.Label96.TabIndex = 31
@@ -1403,7 +1403,7 @@ Partial Class Form1
         'Label95
         '
         Me.Label95.AutoSize = True
-        Me.Label95.Location = New System.Drawing.Point(256, setGetDTWait)
+        Me.Label95.Location = New System.Drawing.Point(256, 100)
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(81, 13)
         Me.Label95.TabIndex = 30
@@ -1412,7 +1412,7 @@ Partial Class Form1
         'Label94
         '
         Me.Label94.AutoSize = True
-        Me.Label94.Location = New System.Drawing.Point(6, setGetDTWait)
+        Me.Label94.Location = New System.Drawing.Point(6, 100)
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(71, 13)
         Me.Label94.TabIndex = 29
@@ -1502,7 +1502,7 @@ Partial Class Form1
         'Label41
         '
         Me.Label41.AutoSize = True
-        Me.Label41.Location = New System.Drawing.Point(350, maxCommands)
+        Me.Label41.Location = New System.Drawing.Point(350, 50)
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(22, 13)
         Me.Label41.TabIndex = 21
@@ -1529,7 +1529,7 @@ Partial Class Form1
         'Label38
         '
         Me.Label38.AutoSize = True
-        Me.Label38.Location = New System.Drawing.Point(83, maxCommands)
+        Me.Label38.Location = New System.Drawing.Point(83, 50)
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(22, 13)
         Me.Label38.TabIndex = 18
@@ -1556,7 +1556,7 @@ Partial Class Form1
         'Label30
         '
         Me.Label30.AutoSize = True
-        Me.Label30.Location = New System.Drawing.Point(256, maxCommands)
+        Me.Label30.Location = New System.Drawing.Point(256, 50)
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(88, 13)
         Me.Label30.TabIndex = 4
@@ -1583,7 +1583,7 @@ Partial Class Form1
         'Label27
         '
         Me.Label27.AutoSize = True
-        Me.Label27.Location = New System.Drawing.Point(6, maxCommands)
+        Me.Label27.Location = New System.Drawing.Point(6, 50)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(71, 13)
         Me.Label27.TabIndex = 1
@@ -1954,7 +1954,7 @@ Partial Class Form1
         Me.ToolTip1.AutomaticDelay = 5
         Me.ToolTip1.AutoPopDelay = 5000
         Me.ToolTip1.InitialDelay = 5
-        Me.ToolTip1.ReshowDelay = setGetDTWait
+        Me.ToolTip1.ReshowDelay = 100
         '
         'Timer1
         '
@@ -2046,7 +2046,7 @@ Partial Class Form1
         'Label102
         '
         Me.Label102.AutoSize = True
-        Me.Label102.Location = New System.Drawing.Point(17, setGetDTWait)
+        Me.Label102.Location = New System.Drawing.Point(17, 100)
         Me.Label102.Name = "Label102"
         Me.Label102.Size = New System.Drawing.Size(16, 13)
         Me.Label102.TabIndex = 11

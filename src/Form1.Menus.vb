@@ -36,12 +36,11 @@ Partial Public Class Form1
     ''' </summary>
     Private macskazasGomb As Boolean = False
     ''' <summary>
-    ''' Console history length; the designer also uses it as a size of 50.
+    ''' Console history length.
     ''' </summary>
     Private maxCommands As Integer = 50
     ''' <summary>
-    ''' Read attempts reboot_Iris waits for the boot message; the designer also uses it as a size
-    ''' of 100.
+    ''' Read attempts reboot_Iris waits for the boot message.
     ''' </summary>
     Private setGetDTWait As Integer = 100
     Private Commands(0) As String

@@ -447,7 +447,7 @@ Partial Public Class Form1
 
         PictureBox1.Left = 555
         PictureBox1.Top = 25
-        PictureBox1.Height = maxCommands
+        PictureBox1.Height = 50
         PictureBox1.Width = 80
 
         Tab_control.Enabled = True
