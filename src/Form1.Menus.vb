@@ -268,17 +268,17 @@ Partial Public Class Form1
         If (type = "hexa") Then
             seged = seged.ToUpper()
             For i As Integer = 1 To seged_length
-                Dim asd As Char = seged(i - 1)
-                Dim asd1 As Integer = Asc(seged(i - 1))
-                If ((asd1 >= 48 And asd1 <= 57) Or (asd = "A") Or (asd = "B") Or (asd = "C") Or (asd = "D") Or (asd = "E") Or (asd = "F")) Then
+                Dim character As Char = seged(i - 1)
+                Dim code As Integer = Asc(seged(i - 1))
+                If ((code >= 48 And code <= 57) Or (character = "A") Or (character = "B") Or (character = "C") Or (character = "D") Or (character = "E") Or (character = "F")) Then
                 Else
                     Return False
                 End If
             Next
         Else
             For i As Integer = 1 To seged_length
-                Dim asd1 As Integer = Asc(seged(i - 1))
-                If (asd1 < 48 Or asd1 > 57) Then
+                Dim code As Integer = Asc(seged(i - 1))
+                If (code < 48 Or code > 57) Then
                     Return False
                 End If
             Next

@@ -50,8 +50,8 @@ Public Class GoogleControl
         initializing(False)
     End Sub
 
-    Sub initializing(Optional asd As Boolean = True)
-        If (asd) Then WebBrowser1.DocumentText = My.Resources.Google_Maps
+    Sub initializing(Optional reload As Boolean = True)
+        If (reload) Then WebBrowser1.DocumentText = My.Resources.Google_Maps
 
         Try
             ' Initialize returning 0 marks the map ready. An exception leaves initialized as it
