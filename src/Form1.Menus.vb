@@ -304,8 +304,7 @@ Partial Public Class Form1
         ' Returns "" unless the reply contains "+OK" and Buffer holds a fwversion line.
         sendCommand("fwversion", True, False, False)
         If (benneVan_e(lastAck(), "+OK")) Then
-            Dim i As Integer = 0
-            i = numberInBuffer("fwversion")
+            Dim i As Integer = numberInBuffer("fwversion")
             If (i >= 0) Then
                 getIRIS_Version_ = Buffer(i)
                 ' The line must contain "="; the result is the text after it, passed through
@@ -390,8 +389,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AdminToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdminToolStripMenuItem.Click
-        Dim pass As String = ""
-        pass = InputBox("Write the sudo password!", "Switch to Admin mode")
+        Dim pass As String = InputBox("Write the sudo password!", "Switch to Admin mode")
         ' InputBox also returns "" on Cancel, so cancelling makes no admin attempt.
         If (pass = "") Then
             Exit Sub

@@ -277,9 +277,8 @@ Partial Public Class Form1
 
     Function UnixToTime(ByVal strUnixTime As String) As DateTime
         ' Val gives 0 for non-numeric text, so bad input yields the epoch instead of an error.
-        Dim d As Date = DateAdd(DateInterval.Second, Val(strUnixTime), New DateTime(1970, 1, 1))
         ' The local offset, daylight saving time included, is added once, by modifyValues.
-        Return d
+        Return DateAdd(DateInterval.Second, Val(strUnixTime), New DateTime(1970, 1, 1))
     End Function
 
     Sub getAllstat()
@@ -614,7 +613,7 @@ Partial Public Class Form1
             index = indexByName(Objects(i).name, Configs)
             If index >= 0 Then
                 If (Configs(index).acc = "admin" And ImAdmin) Or (Not Configs(index).acc = "admin") Then
-                    If Not (holdDifConf = True And (CType(Objects(i).obj.backcolor, Color) = wrongColor Or CType(Objects(i).obj.backcolor, Color) = difColor)) Then
+                    If Not (holdDifConf = True And (Objects(i).obj.backcolor = wrongColor Or Objects(i).obj.backcolor = difColor)) Then
                         If TypeOf Objects(i).obj Is CheckBox Then
                             If Configs(index).val = "true" Then
                                 Objects(i).obj.checked = True
