@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Private COM_PORT As IO.Ports.SerialPort
     Private Configs() As Config_var

@@ -1,6 +1,5 @@
 Imports System.IO.Ports
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Returns the access level a setting needs: "admin", "system" or "everyone". Names not listed,

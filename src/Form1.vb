@@ -1,6 +1,5 @@
 Imports System.Threading
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
