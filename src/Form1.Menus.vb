@@ -127,7 +127,7 @@ Partial Public Class Form1
                         ' "admin" and admin mode is off.
                         If ((Configs(conf_).acc = "admin") And (ImAdmin) Or (Not (Configs(conf_).acc = "admin"))) Then
                             SWr.Write(Configs(conf_).name)
-                            SWr.Write(";")
+                            SWr.Write(seperator)
                             SWr.WriteLine(Configs(conf_).val)
                         End If
                     End If

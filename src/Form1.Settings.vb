@@ -610,7 +610,7 @@ Partial Public Class Form1
             For n As Integer = 0 To Buffer.Length - 1
                 ' Each reply line loses its leading and trailing carriage returns before a single
                 ' CR LF is added.
-                RichTextBox1.AppendText(charCut(Buffer(n), Chr(13)) + Chr(13) + Chr(10))
+                RichTextBox1.AppendText(charCut(Buffer(n), vbCr) + vbCrLf)
             Next
             TextBox20.Text = ""
         End If
@@ -696,7 +696,7 @@ Partial Public Class Form1
                         v_ = Configs(ind).val
                         ' An empty value is sent as a pair of quotes so the set command still
                         ' carries an argument.
-                        If v_ = "" Then v_ = Chr(34) + Chr(34)
+                        If v_ = "" Then v_ = ControlChars.Quote + ControlChars.Quote
                         sendCommand("set " + Configs(ind).name + " " + v_, False, ImAdmin, False)
 
                         If benneVan_e(lastAck, "+OK") Then

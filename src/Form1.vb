@@ -147,7 +147,7 @@ Partial Public Class Form1
         sender.BackColor = validColor
         ' Enter submits the password. Any other key only resets the colour from an earlier failed
         ' attempt.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = vbCr Then
             If switchToAdmin(sender.text) = False Then
                 sender.BackColor = wrongColor
             End If
@@ -323,7 +323,7 @@ Partial Public Class Form1
 
                     Dim datas() As String = Split(stringVegerolVag(3, Buffer(i)), "=")
                     Dim name As String = charCut(datas(0), " ")
-                    Dim value As String = charCut(datas(1), Chr(34) + "; ")
+                    Dim value As String = charCut(datas(1), ControlChars.Quote + "; ")
 
                     If Not IsNothing(name) Then
                         index = indexByName(name, Configs)
@@ -374,8 +374,8 @@ Partial Public Class Form1
 
         If CONNECTED Then
             COM_PORT.Write("k")
-            COM_PORT.Write(Chr(13))
-            COM_PORT.Write(Command + Chr(13))
+            COM_PORT.Write(vbCr)
+            COM_PORT.Write(Command + vbCr)
             retries = wait4Response(waitTimeout)
         End If
 
