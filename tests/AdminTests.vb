@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 7, 13 and 14: the Admin login, Restart IRIS and Beep.
+''' The Admin login, Restart IRIS and Beep.
 ''' </summary>
 Public Class AdminTests
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 12: the Console tab.
+''' The Console tab.
 ''' </summary>
 Public Class ConsoleTests
     <Fact>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 8 to 11: editing and checking fields, Write to IRIS, Save as and Open; then the rules they
-''' rest on (PinPuk, dif and difAll, setDT_DI).
+''' Editing and checking fields, Write to IRIS, Save as and Open; then the rules they rest on
+''' (PinPuk, dif and difAll, setDT_DI).
 ''' </summary>
 Public Class EditTests
     <Fact>

@@ -2,8 +2,8 @@ Imports System.Globalization
 Imports System.Threading
 
 ''' <summary>
-''' Jobs 15 to 19: GPS refresh, the map, the Google Maps link, Feedback and About; then the rules
-''' of the GPS position (getLatLon, latLonToDouble).
+''' GPS refresh, the map, the Google Maps link, Feedback and About; then the rules of the GPS
+''' position (getLatLon, latLonToDouble).
 ''' </summary>
 Public Class OtherTests
     <Fact>

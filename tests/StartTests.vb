@@ -1,6 +1,6 @@
 ''' <summary>
-''' Jobs 1 to 6 and 20: start, the port list, connect, disconnect, a lost port, refresh and exit;
-''' then the rules of what connect shows (modifyValues, UnixToTime).
+''' Start, the port list, connect, disconnect, a lost port, refresh and exit; then the rules of
+''' what connect shows (modifyValues, UnixToTime).
 ''' </summary>
 Public Class StartTests
     <Fact>
